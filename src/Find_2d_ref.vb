@@ -43,7 +43,7 @@ Module Find_2d_ref
         Dim appComp As Inventor.ApprenticeServerComponent
         Dim appDrawDoc As Inventor.ApprenticeServerDrawingDocument
         Dim oRefFileDesc As Inventor.ReferencedFileDescriptor
-        appComp = Activator.CreateInstance(System.Runtime.InteropServices.Marshal.GetTypeFromCLSID(invDocType))
+        appComp = New Inventor.ApprenticeServerComponent
         appDrawDoc = Nothing
         oRefFileDesc = Nothing
         Form1.gbbusy.ForeColor = Color.Red
