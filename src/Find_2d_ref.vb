@@ -22,6 +22,11 @@ Module Find_2d_ref
         ' included.
         Dim idwfiles() As String = System.IO.Directory.GetFiles(path, "*.idw", System.IO.SearchOption.AllDirectories)
         drwfound = 0
+        ' Each pass starts its progress, its count of references and its list anew.
+        icall = 1
+        tref = 0
+        Form1.gb_refdrawings.Text = "REFERENCED DRAWINGS = " & tref
+        Form1.ListView1.Items.Clear()
         Form1.PB.Value = 0
         For Each drw As String In idwfiles
             drwfound = drwfound + 1
@@ -51,7 +56,12 @@ Module Find_2d_ref
 
         ' Paths containing "Templ" (case-sensitive) are not opened and take no progress step.
         If drw.Contains("Templ") = False Then
-            appDrawDoc = appComp.Open(drw)
+            Try
+                appDrawDoc = appComp.Open(drw)
+            Catch ex As Exception
+                ' A drawing that cannot be opened is passed over; the search goes on.
+                Exit Sub
+            End Try
             ' Loop through all referenced files.
             Form1.gbbusy.Text = "BUSY PLEASE WAIT >" & " ACTION " & icall & " OF " & icallmax
             Form1.PB.Value = icall
@@ -74,9 +84,9 @@ Module Find_2d_ref
                         Continue For
                     End If
                 Catch ex As Exception
-                    appDrawDoc.Close()
                 End Try
             Next
+            appDrawDoc.Close()
         End If
         If tref <> 0 Then
             Form1.Refresh()

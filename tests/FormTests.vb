@@ -15,20 +15,21 @@ Public Class FormTests
         Environment.SetEnvironmentVariable("INVENTOR_DOCUMENT", part)
         Environment.SetEnvironmentVariable("INVENTOR_WORKSPACE", workspace)
         IV_FIND_2D.My.MyProject.Forms.Form1 = Nothing
-        IV_FIND_2D.tref = 0 ' one run of the program starts its counts anew
-        IV_FIND_2D.icall = 1
         IV_FIND_2D.My.MyProject.Forms.Form1.Show()
         Return IV_FIND_2D.My.MyProject.Forms.Form1
     End Function
 
-    ' Two drawings reference the part, one another part only, a template and one in other letter case.
+    ' Two drawings reference the part, one another part only, a template, one in other letter case and
+    ' one that cannot be opened while the search runs.
     Private Function Searched(ByRef found() As String) As IV_FIND_2D.Form1
         found = {Drawing("a.idw", part), Drawing("sub/b.idw", part.Replace("Bracket", "Other"), part)}
         Drawing("c.idw", part.Replace("Bracket", "Other"))
         Drawing("Templates/t.idw", part)
         Drawing("d.idw", part.ToUpper())
         Dim form = Started()
-        form.Start.PerformClick()
+        Using locked As New IO.FileStream(Drawing("e.idw", part), IO.FileMode.Open, IO.FileAccess.Read, IO.FileShare.None)
+            form.Start.PerformClick()
+        End Using
         Return form
     End Function
 
@@ -49,6 +50,9 @@ Public Class FormTests
         Assert.Equal(found, listed.Select(Function(item) item.ToolTipText))
         Assert.Equal("REFERENCED DRAWINGS = 2", form.gb_refdrawings.Text)
         Assert.Equal("NOT BUSY (DONE)", form.gbbusy.Text)
+        form.Start.PerformClick() : form.Start.PerformClick() ' each search starts anew; e.idw opens now
+        Assert.Equal(3, form.ListView1.Items.Count)
+        Assert.Equal("REFERENCED DRAWINGS = 3", form.gb_refdrawings.Text)
     End Sub
 
     <Fact>
@@ -62,5 +66,8 @@ Public Class FormTests
         picked.Selected = True
         form.open.PerformClick()
         Assert.Equal(picked.ToolTipText, form.inventorApp.ActiveDocument.FullFileName)
+        form.Start.PerformClick() ' now for the opened drawing, which no drawing references
+        Assert.Equal(0, form.ListView1.Items.Count)
+        Assert.Equal("REFERENCED DRAWINGS = 0", form.gb_refdrawings.Text)
     End Sub
 End Class
