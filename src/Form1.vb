@@ -16,7 +16,7 @@ Public Class Form1
 
     End Sub
 
-    Private Sub Button1_Click(sender As Object, e As EventArgs) Handles Start.Click
+    Private Sub Start_Click(sender As Object, e As EventArgs) Handles Start.Click
         ' Blocks until every drawing is checked; the done status appears only then.
         getdocandref(True)
         gbbusy.ForeColor = Color.Blue
@@ -27,7 +27,7 @@ Public Class Form1
 
     End Sub
 
-    Private Sub Button2_Click(sender As Object, e As EventArgs) Handles open.Click
+    Private Sub open_Click(sender As Object, e As EventArgs) Handles open.Click
         Try
             ' The tooltip holds the full path. With nothing selected, the index throws and the
             ' catch ignores it.
