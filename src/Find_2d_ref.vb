@@ -44,7 +44,6 @@ Module Find_2d_ref
         Form1.PB.Maximum = icallmax * 1.5
     End Sub
     Public Sub getappre(drw As String, ref As String)
-        Dim invDocType As Guid = New Guid("C343ED84-A129-11D3-B799-0060B0F159EF")
         Dim appComp As Inventor.ApprenticeServerComponent
         Dim appDrawDoc As Inventor.ApprenticeServerDrawingDocument
         Dim oRefFileDesc As Inventor.ReferencedFileDescriptor
@@ -77,7 +76,7 @@ Module Find_2d_ref
                         My.Computer.Audio.PlaySystemSound(System.Media.SystemSounds.Asterisk)
                         tref = tref + 1
                         Form1.gb_refdrawings.Text = "REFERENCED DRAWINGS = " & tref
-                        filetoopen = drw.ToString
+                        filetoopen = drw
                         Dim item As New ListViewItem
                         item.Text = System.IO.Path.GetFileName(drw)
                         Form1.ListView1.Items.Add(item).ToolTipText = filetoopen
